@@ -12,7 +12,9 @@ Public Class Main_Form
         Return velbeVanClass.musicsil(text)
     End Function
     Private Sub MusicButton_Click(sender As Object, e As EventArgs) Handles MusicButton.Click
-        music.ShowDialog()
+        Using liste As New music
+            liste.ShowDialog(Me)
+        End Using
     End Sub
 End Class
 End Namespace
