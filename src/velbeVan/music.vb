@@ -12,9 +12,9 @@ Public Class music
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             For i = 0 To OpenFileDialog1.FileNames.Length - 1
                 Dim parts() As String = Split(OpenFileDialog1.FileNames(i), "\")
-                ' Each entry is stored as the file name, then "¤", then the full path; for
-                ' example, C:\Zil\a.mp3 becomes a.mp3¤C:\Zil\a.mp3.
-                Main_Form.musicekle(parts(parts.Length - 1) + "¤" + OpenFileDialog1.FileNames(i))
+                ' Each entry is stored as the file name, then ";", then the full path; for
+                ' example, C:\Zil\a.mp3 becomes a.mp3;C:\Zil\a.mp3.
+                Main_Form.musicekle(parts(parts.Length - 1) + ";" + OpenFileDialog1.FileNames(i))
 
             Next
             doldur()
