@@ -213,7 +213,7 @@ Public Class velbeVan_Class
                 Return sonuc
             Else
 
-                Dim dosyaoku As New StreamReader("bell.txt")
+                Using dosyaoku As New StreamReader("bell.txt")
                 Dim satir As String = Nothing
                 Dim kos1 As String = Nothing
                 Dim kos2 As String = Nothing
@@ -239,6 +239,7 @@ Public Class velbeVan_Class
                     End If
                     satir = dosyaoku.ReadLine
                 Next
+                End Using
                 Return sonuc
             End If
         Catch
@@ -274,13 +275,12 @@ Public Class velbeVan_Class
     Function verisil(ByVal text As String) As Boolean
         Try
             Dim sonuc As Boolean = True
-            Dim dosyaoku As StreamReader
             Dim satir As String = Nothing
             Dim kos2 As String = Nothing
             Dim kos3 As String = Nothing
             Dim instrs As IList(Of String) = New List(Of String)(IO.File.ReadAllLines("bell.txt"))
 
-            dosyaoku = New StreamReader("bell.txt")
+            Using dosyaoku As New StreamReader("bell.txt")
             satir = dosyaoku.ReadLine
             For idx As Integer = 0 To instrs.Count - 1
                 Dim kos1() As String = text.Split(";"c)
@@ -298,6 +298,7 @@ Public Class velbeVan_Class
                 End If
                 satir = dosyaoku.ReadLine
             Next
+            End Using
             Return sonuc
         Catch
             Dim sonuc As Boolean = False
