@@ -16,6 +16,7 @@ Public Class BellTests
 
     <Fact>
     Public Sub Veriisle2AddsWithEnSonaAndOtherwiseReplacesTheSameKey()
+        File.Delete("bell.txt")
         Assert.True(zil.veriisle2(Ring("Pzt", "1", "08:30:00"), "en_sona"))
         Assert.True(zil.veriisle2(Ring("Pzt", "2", "09:20:00"), "en_sona"))
         Assert.True(zil.veriisle2(Ring("Pzt", "1", "08:40:00"), "duzenle"))

@@ -17,6 +17,8 @@ Public Class MusicTests
     <Fact>
     Public Sub EkleListsSeveralChosenFilesSortedByName()
         OpenList()
+        ' The first entry is added while music.txt does not exist yet.
+        File.Delete("music.txt")
         Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "zil")).FullName
         Dim b = Path.Combine(folder, "B.MP3"), a = Path.Combine(folder, "A.MP3")
         File.WriteAllText(a, "") : File.WriteAllText(b, "")
@@ -50,6 +52,10 @@ Public Class MusicTests
         liste.SilToolStripMenuItem.PerformClick()
         Assert.Equal({"a.mp3;/zil/a.mp3"}, File.ReadAllLines("music.txt"))
         Assert.Equal({"a.mp3"}, Shown())
+        ' A name with no line leaves music.txt closed for the next entry.
+        Dim zil As New velbeVan.velbeVan_Class
+        zil.musicsil("yok.mp3")
+        Assert.True(zil.musicekle("c.mp3;/zil/c.mp3"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -25,6 +25,8 @@ Public Class velbeVan_Class
             Dim sonuc As Boolean = True
             Dim sb As New StringBuilder
             Dim dosyalar() As String = IO.Directory.GetFiles(Application.StartupPath, "music.txt")
+            ' Where music.txt does not exist yet, the entry alone is written.
+            If dosyalar.Length = 0 Then sb.AppendLine(text)
             For Each satir In dosyalar
                 Using dosyaoku As New StreamReader(satir)
                     ' The new entry goes before the existing lines, and two blank lines follow
@@ -75,7 +77,6 @@ Public Class velbeVan_Class
     Function musicsil(ByVal text As String) As Boolean
         Try
             Dim sonuc As Boolean = True
-            Dim dosyaoku As StreamReader
             Dim satir As String = Nothing
             Dim kos1 As String = Nothing
             Dim kos3 As String = Nothing
@@ -83,7 +84,7 @@ Public Class velbeVan_Class
 
             ' The same file is walked twice, once as a list and once through a reader, so satir
             ' always holds the line at index idx.
-            dosyaoku = New StreamReader("music.txt")
+            Using dosyaoku As New StreamReader("music.txt")
             satir = dosyaoku.ReadLine
             For idx As Integer = 0 To instrs.Count - 1
                 kos1 = text.Split(";"c)(0)
@@ -101,6 +102,7 @@ Public Class velbeVan_Class
                 End If
                 satir = dosyaoku.ReadLine
             Next
+            End Using
             Return sonuc
         Catch
             Dim sonuc As Boolean = False
@@ -118,9 +120,9 @@ Public Class velbeVan_Class
             Dim hkont As Integer = Convert.ToUInt32(strt)
             Dim mmkont As Integer = Convert.ToUInt32(strmm)
             Dim sskont As Integer = Convert.ToUInt32(strss)
-            ' Hours up to 24 and minutes and seconds up to 60 pass; the separator characters are
+            ' Hours up to 23 and minutes and seconds up to 59 pass; the separator characters are
             ' not checked.
-            If hkont > 24 Or mmkont > 60 Or sskont > 60 Then Return False
+            If hkont > 23 Or mmkont > 59 Or sskont > 59 Then Return False
             Dim sonuc As Boolean = True
             Return sonuc
         Catch
@@ -198,6 +200,7 @@ Public Class velbeVan_Class
             ' Only "en_sona" adds a line; any other value replaces the line that has the same
             ' first two fields.
             If KaydetDuzen = "en_sona" Then
+                If dosyalar.Length = 0 Then sb.AppendLine(text)
                 For Each satir In dosyalar
                     Using dosyaoku As New StreamReader(satir)
                         sb.AppendLine(text)
@@ -223,6 +226,8 @@ Public Class velbeVan_Class
 
                 satir = dosyaoku.ReadLine
                 For idx As Integer = 0 To instrs.Count - 1
+                    ' The entries end at the first blank line, which has no second field.
+                    If satir = "" Then Exit For
                     kos1 = text.Split(";"c)(0)
                     kos2 = text.Split(";"c)(1)
                     kos3 = satir.Split(";"c)(0)
@@ -283,6 +288,7 @@ Public Class velbeVan_Class
             Using dosyaoku As New StreamReader("bell.txt")
             satir = dosyaoku.ReadLine
             For idx As Integer = 0 To instrs.Count - 1
+                If satir = "" Then Exit For
                 Dim kos1() As String = text.Split(";"c)
                 ' The key is the first two fields rejoined, so "A;B;C" gives "A;B"; only the first
                 ' matching line is removed.
