@@ -25,8 +25,8 @@ Public Class velbeVan_Class
             Dim sonuc As Boolean = True
             Dim sb As New StringBuilder
             Dim dosyalar() As String = IO.Directory.GetFiles(Application.StartupPath, "music.txt")
-            ' Where music.txt does not exist yet, the entry alone is written.
-            If dosyalar.Length = 0 Then sb.AppendLine(text)
+            ' Where music.txt does not exist yet, it is written as for an empty file.
+            If dosyalar.Length = 0 Then sb.AppendLine(text).AppendLine().AppendLine()
             For Each satir In dosyalar
                 Using dosyaoku As New StreamReader(satir)
                     ' The new entry goes before the existing lines, and two blank lines follow
@@ -200,7 +200,7 @@ Public Class velbeVan_Class
             ' Only "en_sona" adds a line; any other value replaces the line that has the same
             ' first two fields.
             If KaydetDuzen = "en_sona" Then
-                If dosyalar.Length = 0 Then sb.AppendLine(text)
+                If dosyalar.Length = 0 Then sb.AppendLine(text).AppendLine().AppendLine()
                 For Each satir In dosyalar
                     Using dosyaoku As New StreamReader(satir)
                         sb.AppendLine(text)
