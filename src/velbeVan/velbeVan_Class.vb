@@ -85,23 +85,23 @@ Public Class velbeVan_Class
             ' The same file is walked twice, once as a list and once through a reader, so satir
             ' always holds the line at index idx.
             Using dosyaoku As New StreamReader("music.txt")
-            satir = dosyaoku.ReadLine
-            For idx As Integer = 0 To instrs.Count - 1
-                kos1 = text.Split(";"c)(0)
-                kos3 = satir.Split(";"c)(0)
-                ' Lines are matched on the first field only. Only the first match is removed, and
-                ' no match still returns True.
-                If kos1 = kos3 Then
-                    ' The reader holds the file open with read-only sharing, so it must be closed
-                    ' before WriteAllLines rewrites the file.
-                    dosyaoku.Dispose()
-                    dosyaoku.Close()
-                    instrs.RemoveAt(idx)
-                    IO.File.WriteAllLines("music.txt", instrs.ToArray())
-                    Return sonuc
-                End If
                 satir = dosyaoku.ReadLine
-            Next
+                For idx As Integer = 0 To instrs.Count - 1
+                    kos1 = text.Split(";"c)(0)
+                    kos3 = satir.Split(";"c)(0)
+                    ' Lines are matched on the first field only. Only the first match is removed, and
+                    ' no match still returns True.
+                    If kos1 = kos3 Then
+                        ' The reader holds the file open with read-only sharing, so it must be closed
+                        ' before WriteAllLines rewrites the file.
+                        dosyaoku.Dispose()
+                        dosyaoku.Close()
+                        instrs.RemoveAt(idx)
+                        IO.File.WriteAllLines("music.txt", instrs.ToArray())
+                        Return sonuc
+                    End If
+                    satir = dosyaoku.ReadLine
+                Next
             End Using
             Return sonuc
         Catch
@@ -217,33 +217,33 @@ Public Class velbeVan_Class
             Else
 
                 Using dosyaoku As New StreamReader("bell.txt")
-                Dim satir As String = Nothing
-                Dim kos1 As String = Nothing
-                Dim kos2 As String = Nothing
-                Dim kos3 As String = Nothing
-                Dim kos4 As String = Nothing
-                Dim instrs As IList(Of String) = New List(Of String)(IO.File.ReadAllLines("bell.txt"))
+                    Dim satir As String = Nothing
+                    Dim kos1 As String = Nothing
+                    Dim kos2 As String = Nothing
+                    Dim kos3 As String = Nothing
+                    Dim kos4 As String = Nothing
+                    Dim instrs As IList(Of String) = New List(Of String)(IO.File.ReadAllLines("bell.txt"))
 
-                satir = dosyaoku.ReadLine
-                For idx As Integer = 0 To instrs.Count - 1
-                    ' The entries end at the first blank line, which has no second field.
-                    If satir = "" Then Exit For
-                    kos1 = text.Split(";"c)(0)
-                    kos2 = text.Split(";"c)(1)
-                    kos3 = satir.Split(";"c)(0)
-                    kos4 = satir.Split(";"c)(1)
-                    ' The first two fields form the key. Only the first matching line is replaced,
-                    ' and text with no match leaves the file unchanged but still returns True.
-                    If kos1 = kos3 And kos2 = kos4 Then
-                        dosyaoku.Dispose()
-                        dosyaoku.Close()
-                        instrs.RemoveAt(idx)
-                        instrs.Insert(idx, text)
-                        IO.File.WriteAllLines("bell.txt", instrs.ToArray())
-                        Return sonuc
-                    End If
                     satir = dosyaoku.ReadLine
-                Next
+                    For idx As Integer = 0 To instrs.Count - 1
+                        ' The entries end at the first blank line, which has no second field.
+                        If satir = "" Then Exit For
+                        kos1 = text.Split(";"c)(0)
+                        kos2 = text.Split(";"c)(1)
+                        kos3 = satir.Split(";"c)(0)
+                        kos4 = satir.Split(";"c)(1)
+                        ' The first two fields form the key. Only the first matching line is replaced,
+                        ' and text with no match leaves the file unchanged but still returns True.
+                        If kos1 = kos3 And kos2 = kos4 Then
+                            dosyaoku.Dispose()
+                            dosyaoku.Close()
+                            instrs.RemoveAt(idx)
+                            instrs.Insert(idx, text)
+                            IO.File.WriteAllLines("bell.txt", instrs.ToArray())
+                            Return sonuc
+                        End If
+                        satir = dosyaoku.ReadLine
+                    Next
                 End Using
                 Return sonuc
             End If
@@ -286,24 +286,24 @@ Public Class velbeVan_Class
             Dim instrs As IList(Of String) = New List(Of String)(IO.File.ReadAllLines("bell.txt"))
 
             Using dosyaoku As New StreamReader("bell.txt")
-            satir = dosyaoku.ReadLine
-            For idx As Integer = 0 To instrs.Count - 1
-                If satir = "" Then Exit For
-                Dim kos1() As String = text.Split(";"c)
-                ' The key is the first two fields rejoined, so "A;B;C" gives "A;B"; only the first
-                ' matching line is removed.
-                kos2 = kos1(0) + ";" + kos1(1)
-                Dim kos4() As String = satir.Split(";"c)
-                kos3 = kos4(0) + ";" + kos4(1)
-                If kos2 = kos3 Then
-                    dosyaoku.Dispose()
-                    dosyaoku.Close()
-                    instrs.RemoveAt(idx)
-                    IO.File.WriteAllLines("bell.txt", instrs.ToArray())
-                    Return sonuc
-                End If
                 satir = dosyaoku.ReadLine
-            Next
+                For idx As Integer = 0 To instrs.Count - 1
+                    If satir = "" Then Exit For
+                    Dim kos1() As String = text.Split(";"c)
+                    ' The key is the first two fields rejoined, so "A;B;C" gives "A;B"; only the first
+                    ' matching line is removed.
+                    kos2 = kos1(0) + ";" + kos1(1)
+                    Dim kos4() As String = satir.Split(";"c)
+                    kos3 = kos4(0) + ";" + kos4(1)
+                    If kos2 = kos3 Then
+                        dosyaoku.Dispose()
+                        dosyaoku.Close()
+                        instrs.RemoveAt(idx)
+                        IO.File.WriteAllLines("bell.txt", instrs.ToArray())
+                        Return sonuc
+                    End If
+                    satir = dosyaoku.ReadLine
+                Next
             End Using
             Return sonuc
         Catch
