@@ -22,7 +22,6 @@ Public Class velbeVan_Class
     Public velbeVan_suresi As Integer
     Function musicekle(ByVal text As String) As Boolean
         Try
-            Dim sonuc As Boolean = True
             Dim sb As New StringBuilder
             Dim dosyalar() As String = IO.Directory.GetFiles(Application.StartupPath, "music.txt")
             ' Where music.txt does not exist yet, it is written as for an empty file.
@@ -41,10 +40,9 @@ Public Class velbeVan_Class
             Using dosyaz As New StreamWriter("music.txt")
                 dosyaz.Write(sb.ToString)
             End Using
-            Return sonuc
+            Return True
         Catch
-            Dim sonuc As Boolean = False
-            Return sonuc
+            Return False
         End Try
     End Function
 
@@ -76,7 +74,6 @@ Public Class velbeVan_Class
 
     Function musicsil(ByVal text As String) As Boolean
         Try
-            Dim sonuc As Boolean = True
             Dim satir As String = Nothing
             Dim kos1 As String = Nothing
             Dim kos3 As String = Nothing
@@ -98,15 +95,14 @@ Public Class velbeVan_Class
                         dosyaoku.Close()
                         instrs.RemoveAt(idx)
                         IO.File.WriteAllLines("music.txt", instrs.ToArray())
-                        Return sonuc
+                        Return True
                     End If
                     satir = dosyaoku.ReadLine
                 Next
             End Using
-            Return sonuc
+            Return True
         Catch
-            Dim sonuc As Boolean = False
-            Return sonuc
+            Return False
         End Try
     End Function
     Function hour_kontrol(ByVal hourt As String) As Boolean
@@ -123,11 +119,9 @@ Public Class velbeVan_Class
             ' Hours up to 23 and minutes and seconds up to 59 pass; the separator characters are
             ' not checked.
             If hkont > 23 Or mmkont > 59 Or sskont > 59 Then Return False
-            Dim sonuc As Boolean = True
-            Return sonuc
+            Return True
         Catch
-            Dim sonuc As Boolean = False
-            Return sonuc
+            Return False
         End Try
     End Function
     Sub verial(ByVal text As String, ByVal data As DataTable)
@@ -137,10 +131,8 @@ Public Class velbeVan_Class
         Dim baglanti As New OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;data source=" & Application.StartupPath & "\" & Ortak & ";Persist Security Info=False")
         baglanti.Open()
         Dim da As New OleDbDataAdapter
-        Dim komut As New OleDbCommand
-        komut = New OleDbCommand(text, baglanti)
+        Dim komut As New OleDbCommand(text, baglanti)
         da.SelectCommand = komut
-        komut.Connection = baglanti
         da.Fill(data)
         baglanti.Close()
     End Sub
@@ -185,16 +177,13 @@ Public Class velbeVan_Class
             ' Any failure, including a bad statement, returns False instead of throwing.
             komut.ExecuteNonQuery()
             baglanti.Close()
-            Dim sonuc As Boolean = True
-            Return sonuc
+            Return True
         Catch
-            Dim sonuc As Boolean = False
-            Return sonuc
+            Return False
         End Try
     End Function
     Function veriisle2(ByVal text As String, ByVal KaydetDuzen As String) As Boolean
         Try
-            Dim sonuc As Boolean = True
             Dim sb As New StringBuilder
             Dim dosyalar() As String = IO.Directory.GetFiles(Application.StartupPath, "bell.txt")
             ' Only "en_sona" adds a line; any other value replaces the line that has the same
@@ -213,7 +202,7 @@ Public Class velbeVan_Class
                 Using dosyaz As New StreamWriter("bell.txt")
                     dosyaz.Write(sb.ToString)
                 End Using
-                Return sonuc
+                Return True
             Else
 
                 Using dosyaoku As New StreamReader("bell.txt")
@@ -240,29 +229,24 @@ Public Class velbeVan_Class
                             instrs.RemoveAt(idx)
                             instrs.Insert(idx, text)
                             IO.File.WriteAllLines("bell.txt", instrs.ToArray())
-                            Return sonuc
+                            Return True
                         End If
                         satir = dosyaoku.ReadLine
                     Next
                 End Using
-                Return sonuc
+                Return True
             End If
         Catch
-            Dim sonuc As Boolean = False
-            Return sonuc
+            Return False
         End Try
     End Function
 
     Function veriislesettings(ByVal text As String) As Boolean
         Try
-            Dim sonuc As Boolean = True
             Dim sb As New StringBuilder
-            Dim dosyalar() As String = IO.Directory.GetFiles(Application.StartupPath, "settings.txt")
-            Dim filename As String
-            filename = "settings.txt"
             ' Create empties the file and Dispose releases its handle before the writer opens it,
             ' so the file ends up holding only text.
-            IO.File.Create(filename).Dispose()
+            IO.File.Create("settings.txt").Dispose()
 
             sb.AppendLine(text)
             sb.AppendLine()
@@ -270,16 +254,14 @@ Public Class velbeVan_Class
             Using dosyaz As New StreamWriter("settings.txt")
                 dosyaz.Write(sb.ToString)
             End Using
-            Return sonuc
+            Return True
 
         Catch
-            Dim sonuc As Boolean = False
-            Return sonuc
+            Return False
         End Try
     End Function
     Function verisil(ByVal text As String) As Boolean
         Try
-            Dim sonuc As Boolean = True
             Dim satir As String = Nothing
             Dim kos2 As String = Nothing
             Dim kos3 As String = Nothing
@@ -300,29 +282,24 @@ Public Class velbeVan_Class
                         dosyaoku.Close()
                         instrs.RemoveAt(idx)
                         IO.File.WriteAllLines("bell.txt", instrs.ToArray())
-                        Return sonuc
+                        Return True
                     End If
                     satir = dosyaoku.ReadLine
                 Next
             End Using
-            Return sonuc
+            Return True
         Catch
-            Dim sonuc As Boolean = False
-            Return sonuc
+            Return False
         End Try
     End Function
     Function verisiltumu(ByVal text As String) As Boolean
         Try
-            Dim sonuc As Boolean = True
-            Dim filename As String
-            filename = "bell.txt"
             ' Truncates bell.txt to zero bytes, removing every bell entry; Dispose releases the
             ' handle at once.
-            IO.File.Create(filename).Dispose()
-            Return sonuc
+            IO.File.Create("bell.txt").Dispose()
+            Return True
         Catch
-            Dim sonuc As Boolean = False
-            Return sonuc
+            Return False
         End Try
     End Function
 End Class
